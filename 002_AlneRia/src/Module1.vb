@@ -1,0 +1,76 @@
+Imports System.IO
+Imports System.Runtime.Serialization.Formatters.Binary
+Imports System.Security.Principal
+
+Module Module1
+
+
+    Sub Serialize(ByVal fi As System.IO.FileInfo, ByVal obj As Object)
+        Using strm = fi.Open(System.IO.FileMode.Create)
+            Serialize(strm, obj)
+        End Using
+    End Sub
+
+    Sub Serialize(ByVal strm As System.IO.Stream, ByVal obj As Object)
+        Dim bf = New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+        bf.Serialize(strm, obj)
+    End Sub
+
+    Function Deserialize(Of T)(ByVal fi As System.IO.FileInfo) As T
+        Using strm = fi.OpenRead()
+            Return Deserialize(Of T)(strm)
+        End Using
+    End Function
+
+    Function Deserialize(Of T)(ByVal strm As System.IO.Stream) As T
+        Dim bf = New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+        Dim res = bf.Deserialize(strm)
+        Return CType(res, T)
+    End Function
+
+    Function GetHDDSerial() As String
+        Dim Result = WindowsIdentity.GetCurrent().User.Value
+        Result = Replace(Result, "-", "")
+        Result = Replace(Result, " ", "")
+        Result = Replace(Result, "0", "")
+        Result = "0000000000" & Replace(Result, "1", "")
+        Result = Right(Result, 10)
+        Return Result
+    End Function
+
+
+    Function IstDemo() As Boolean
+        If My.Settings.Seriennummer = "" Then
+            Return True
+        End If
+        If Left(My.Settings.Seriennummer, 1) <> 8 Or My.Settings.Seriennummer.Length <> 5 Then
+            Return True
+        End If
+
+        Dim lizenzcode As String
+        lizenzcode = CInt(CLng(GetHDDSerial()) / 7111)
+        Dim lizenz As String
+
+        lizenz = "BSS-" & lizenzcode & "-" & GetHDDSerial()
+        If My.Settings.Lizenz = lizenz Then
+            Return False
+        End If
+        Return True
+    End Function
+
+    Sub SeekFiles(ByVal Root As String, ByRef FileArray As List(Of String))
+        Dim DirArray, FileArrayLocal As String()
+        Try
+            FileArrayLocal = Directory.GetFiles(Root)
+            DirArray = Directory.GetDirectories(Root)
+
+
+            Dim intFiles As Integer = UBound(FileArrayLocal)
+            For intFilesCounter = 0 To intFiles
+                FileArray.Add(FileArrayLocal(intFilesCounter).ToString)
+            Next
+        Catch ex As Exception
+
+        End Try
+    End Sub
+End Module
