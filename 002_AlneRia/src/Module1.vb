@@ -29,7 +29,13 @@ Module Module1
     End Function
 
     Function GetHDDSerial() As String
-        Dim Result = WindowsIdentity.GetCurrent().User.Value
+        Dim Result As String
+        Try
+            Result = WindowsIdentity.GetCurrent().User.Value
+        Catch ex As NotImplementedException
+            ' Mono gives no SID for the user; the user's numeric id, which it gives as Token, stands in.
+            Result = WindowsIdentity.GetCurrent().Token.ToString
+        End Try
         Result = Replace(Result, "-", "")
         Result = Replace(Result, " ", "")
         Result = Replace(Result, "0", "")
