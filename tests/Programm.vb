@@ -92,10 +92,8 @@ Friend Class Programm
         Element(Of Button)(Haupt, name).PerformClick()
     End Sub
 
-    Sub Tick(Optional anzahl As Integer = 1)
-        For i = 1 To anzahl
-            Rufe(Haupt, "Timer1_Tick", Haupt, EventArgs.Empty)
-        Next
+    Sub Tick()
+        Rufe(Haupt, "Timer1_Tick", Haupt, EventArgs.Empty)
     End Sub
 
     ''' <summary>
