@@ -50,13 +50,13 @@ Public Class AblaufTests
     Sub Die_Importdatei_wird_jeden_zweiten_Tick_gelesen_und_geloescht(name As String)
         Programm.Mit(name, Sub(p)
                                Dim datei = Path.Combine(p.Ordner, "ausgabenummern.txt")
-                               File.WriteAllLines(datei, {"123", "", "456"})
+                               File.WriteAllLines(datei, {"123", "", "45"})
                                p.Starte()
                                p.Tick()
                                Assert.True(File.Exists(datei))
                                p.Tick()
                                Assert.False(File.Exists(datei))
-                               Assert.Equal({"123", "456"}, Programm.Nummern(p.Haupt, "ListView1").Select(Function(n) Trim(n)))
+                               Assert.Equal({"123", "045"}, Programm.Nummern(p.Haupt, "ListView1"))
                            End Sub)
     End Sub
 
@@ -72,6 +72,21 @@ Public Class AblaufTests
                                Assert.Equal(5, Programm.Nummern(p.Haupt, "ListView2").Length)
                                Assert.Equal({"001", "002", "003", "004"}, Programm.Nummern(p.Anzeige(), "ListView_big4"))
                                Assert.Equal({"005"}, Programm.Nummern(p.Anzeige(), "ListView_big5"))
+
+                               ' A collected number entered again is a new open entry of its own.
+                               p.Klicke("ListView2", "001")
+                               p.Tippe("1" & vbLf)
+                               p.Klicke("ListView1", "001")
+                               Assert.Empty(Programm.Nummern(p.Haupt, "ListView1"))
+                               Assert.Equal({"001"}, Programm.Nummern(p.Haupt, "ListView3"))
+                               p.Klicke("ListView2", "001")
+                               Assert.Equal({"001", "001"}, Programm.Nummern(p.Haupt, "ListView3"))
+                               p.Knopf("btn_korrektur")
+                               p.Klicke("ListView3", "001")
+                               p.Knopf("btn_einzelloeschen")
+                               p.Klicke("ListView3", "001")
+                               Assert.Empty(Programm.Nummern(p.Haupt, "ListView3"))
+                               Assert.Contains("001", Programm.Nummern(p.Haupt, "ListView2"))
                            End Sub)
     End Sub
 
@@ -145,22 +160,35 @@ Public Class AblaufTests
     Sub Die_Bilder_des_Ordners_erscheinen_reihum_und_die_Vorschau_zeigt_die_Anzeige(name As String)
         Programm.Mit(name, Sub(p)
                                Dim bilder = Directory.CreateDirectory(Path.Combine(p.Ordner, "bilder")).FullName
-                               For Each groesse In {1, 2}
+                               For Each groesse In {1, 2, 3}
                                    Using bild As New Bitmap(groesse, groesse)
-                                       bild.Save(Path.Combine(bilder, groesse & ".png"), ImageFormat.Png)
+                                       bild.Save(Path.Combine(bilder, If(groesse > 1, Directory.CreateDirectory(Path.Combine(bilder, "unter")).FullName, bilder), groesse & ".png"), ImageFormat.Png)
                                    End Using
                                Next
                                File.WriteAllText(Path.Combine(bilder, "c.txt"), "kein Bild")
                                p.Einstellungen("Bildordner") = bilder
                                p.Starte()
 
-                               Dim gezeigt As New HashSet(Of Integer)
-                               For i = 1 To 19
+                               ' Each picture tick shows the next picture; the one before is released.
+                               Dim gezeigt As New List(Of Image), vorschauen As New List(Of Image), breiten As New List(Of Integer)
+                               For i = 1 To 13
                                    p.Tick()
-                                   gezeigt.Add(Programm.Element(Of Panel)(p.Anzeige(), "Panel_Video").BackgroundImage.Width)
+                                   If i Mod 6 <> 1 Then Continue For
+                                   gezeigt.Add(Programm.Element(Of Panel)(p.Anzeige(), "Panel_Video").BackgroundImage)
+                                   breiten.Add(gezeigt.Last().Width)
+                                   vorschauen.Add(Programm.Element(Of Panel)(p.Haupt, "Panel_VideoThumb").BackgroundImage)
                                Next
-                               Assert.Equal({1, 2}, gezeigt.OrderBy(Function(b) b))
-                               Assert.NotNull(Programm.Element(Of Panel)(p.Haupt, "Panel_VideoThumb").BackgroundImage)
+                               Assert.Equal({1, 2, 3}, breiten.OrderBy(Function(b) b))
+                               For Each altes In gezeigt.Take(2).Concat(vorschauen.Take(2))
+                                   Assert.Throws(Of ArgumentException)(Function() altes.Width)
+                               Next
+
+                               ' Pictures taken out of the folder are no longer shown.
+                               Directory.Delete(Path.Combine(bilder, "unter"), True)
+                               For i = 1 To 12
+                                   p.Tick()
+                               Next
+                               Assert.Equal(1, Programm.Element(Of Panel)(p.Anzeige(), "Panel_Video").BackgroundImage.Width)
                            End Sub)
     End Sub
 
@@ -209,6 +237,7 @@ Public Class AblaufTests
                                Assert.Equal("81234", p.Einstellungen("Seriennummer"))
                                Assert.Equal(True, p.Einstellungen("KeineVorschau"))
                                Assert.Equal(True, p.Einstellungen("Vierstellig"))
+                               Assert.Equal(0, p.Einstellungen("Bildschirmnummer"))
                                Assert.Equal("", p.Einstellungen("FlexX_Datenverzeichnis"))
                                Assert.Equal("In Arbeit", Programm.Element(Of Label)(p.Anzeige(), "Label1").Text)
                                Assert.Equal(Color.Red, Programm.Element(Of Label)(p.Anzeige(), "Label1").BackColor)

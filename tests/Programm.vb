@@ -30,7 +30,10 @@ Friend Class Programm
         Dim vorher = Environment.CurrentDirectory
         Directory.CreateDirectory(p.Ordner)
         Environment.CurrentDirectory = p.Ordner
-        p.Einstellungen.Reset()
+        ' Set one by one: under Mono, Reset() can keep values that the test before saved.
+        For Each einstellung As SettingsProperty In p.Einstellungen.Properties
+            p.Einstellungen(einstellung.Name) = ComponentModel.TypeDescriptor.GetConverter(einstellung.PropertyType).ConvertFromInvariantString(CStr(einstellung.DefaultValue))
+        Next
         p.Einstellungen("FlexX_Datenverzeichnis") = p.Ordner
         Dim faden As New Thread(Sub()
                                     Try

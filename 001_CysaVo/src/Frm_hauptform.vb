@@ -103,10 +103,10 @@ Public Class Frm_hauptform
                 For i As Integer = 1 To aktuellerZeiger - 1
 
                     TastaturPuffer.Clear()
-                    ' Every imported line becomes exactly four characters. "12" is stored as "12
-                    ' " and "12345" as "1234", so the leading-zero padding in NummerHinzufuegen
-                    ' never applies to imported numbers.
-                    TastaturPuffer.Append(Strings.Left(InputPufferString(i) & "    ", 4)) 'auffüllen auf 4 Stellen
+                    ' Every imported line is trimmed and cut to four characters. "12345" is stored
+                    ' as "1234", and "12" gets the leading-zero padding in NummerHinzufuegen like
+                    ' a typed number.
+                    TastaturPuffer.Append(Strings.Left(Trim(InputPufferString(i)), 4))
 
                     If Not Trim(TastaturPuffer.ToString) = "" Then
                         NummerHinzufuegen() 'eingefügt
@@ -131,17 +131,20 @@ Public Class Frm_hauptform
             'Videospielen
             If Not My.Settings.Bildordner = "" Then
 
+                BilderListe.Clear()
                 SeekFiles(My.Settings.Bildordner, BilderListe)
                 If BilderListe.Count > 0 Then
                     For i As Integer = AktuellesBild To BilderListe.Count - 1
+                        AktuellesBild += 1
                         ' Only .jpg, .gif, .bmp and .png entries, in any letter case, are shown.
                         If UCase(BilderListe(i)).EndsWith(".JPG") Or UCase(BilderListe(i)).EndsWith(".GIF") Or UCase(BilderListe(i)).EndsWith(".BMP") Or UCase(BilderListe(i)).EndsWith(".PNG") Then
-                            AktuellesBild += 1
+                            Dim altesBild As Image = Frm_anzeige.Panel_Video.BackgroundImage
                             Frm_anzeige.Panel_Video.BackgroundImage = Image.FromFile(BilderListe.Item(i))
+                            If altesBild IsNot Nothing Then altesBild.Dispose()
                             Exit For
                         End If
                     Next
-                    If AktuellesBild = BilderListe.Count - 1 Then AktuellesBild = 0
+                    If AktuellesBild >= BilderListe.Count Then AktuellesBild = 0
 
                 End If
 
@@ -156,7 +159,9 @@ Public Class Frm_hauptform
             ' appears in the preview too.
             g.CopyFromScreen(Frm_anzeige.Location.X, Frm_anzeige.Location.Y, 0, 0, Frm_anzeige.Size)
             g.Dispose()
+            Dim alteVorschau As Image = Panel_VideoThumb.BackgroundImage
             Panel_VideoThumb.BackgroundImage = _image
+            If alteVorschau IsNot Nothing Then alteVorschau.Dispose()
 
         End If
     End Sub
@@ -435,7 +440,7 @@ Public Class Frm_hauptform
         Dim StringZumLoeschen As String = ListView1.SelectedItems.Item(0).Text
 
         For x As Integer = 1 To MaxNummernListe
-            If NummernListe(x).Nummer = StringZumLoeschen Then
+            If NummernListe(x).Nummer = StringZumLoeschen And NummernListe(x).Status = 1 Then
                 'ab Status 2 ändern
                 If ListView1.BackColor = Color.Red Then
                     NummernListe(x).Status = 0
@@ -466,7 +471,7 @@ Public Class Frm_hauptform
         Dim StringZumLoeschen As String = ListView2.SelectedItems.Item(0).Text
 
         For x As Integer = 1 To MaxNummernListe
-            If NummernListe(x).Nummer = StringZumLoeschen Then
+            If NummernListe(x).Nummer = StringZumLoeschen And NummernListe(x).Status = 2 Then
                 'löschen
                 If ListView1.BackColor = Color.Red Then
                     NummernListe(x).Status = 1 'löschen
@@ -495,7 +500,7 @@ Public Class Frm_hauptform
         Dim StringZumLoeschen As String = ListView3.SelectedItems.Item(0).Text
 
         For x As Integer = 1 To MaxNummernListe
-            If NummernListe(x).Nummer = StringZumLoeschen Then
+            If NummernListe(x).Nummer = StringZumLoeschen And NummernListe(x).Status = 3 Then
                 'wieder aufmachen
                 If ListView1.BackColor = Color.Red Then
                     NummernListe(x).Status = 2 'löschen

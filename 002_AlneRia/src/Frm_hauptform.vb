@@ -107,10 +107,10 @@ Public Class Frm_hauptform
 				For a = 1 To int - 1
 
 					TastaturPuffer.Clear()
-					' Each imported line becomes exactly four characters, cut or padded with
-					' trailing spaces: "0123456" gives "0123", "42" gives "42  ". Blank lines pad
-					' to four spaces and are skipped below.
-					TastaturPuffer.Append(Microsoft.VisualBasic.Left(InputPufferString(a) & "    ", 4))
+					' Each imported line is trimmed and cut to four characters: "0123456" gives
+					' "0123", "42" stays "42" and is zero-padded like a typed entry. Blank lines
+					' are skipped below.
+					TastaturPuffer.Append(Microsoft.VisualBasic.Left(Trim(InputPufferString(a)), 4))
 
 					If Trim(TastaturPuffer.ToString) = "" Then
 						TastaturPuffer.Clear()
@@ -137,19 +137,22 @@ Public Class Frm_hauptform
 
 			If My.Settings.Bildordner <> "" Then
 
+				BilderListe.Clear()
 				SeekFiles(My.Settings.Bildordner, BilderListe)
 
 				If BilderListe.Count > 0 Then
 					For vvv = AktuellesBild To BilderListe.Count - 1
+						AktuellesBild += 1
 						If UCase(BilderListe(vvv)).EndsWith(".JPG") Or UCase(BilderListe(vvv)).EndsWith(".GIF") Or UCase(BilderListe(vvv)).EndsWith(".BMP") Or UCase(BilderListe(vvv)).EndsWith(".PNG") Then
-							AktuellesBild += 1
+							Dim altesBild As Image = Frm_anzeige.Panel_Video.BackgroundImage
 							Frm_anzeige.Panel_Video.BackgroundImage = Image.FromFile(BilderListe(vvv))
+							If altesBild IsNot Nothing Then altesBild.Dispose()
 							Exit For
 						End If
 					Next
 
-					' Wraps back to the first picture once the last index is reached.
-					If AktuellesBild = BilderListe.Count - 1 Then
+					' Wraps back to the first picture once the last entry has been passed.
+					If AktuellesBild >= BilderListe.Count Then
 
 						AktuellesBild = 0
 
@@ -168,7 +171,9 @@ Public Class Frm_hauptform
 				Dim g As Graphics = Graphics.FromImage(sourceControlRect)
 				g.CopyFromScreen(Frm_anzeige.Location.X, Frm_anzeige.Location.Y, 0, 0, Frm_anzeige.Size)
 				g.Dispose()
+				Dim alteVorschau As Image = Panel_VideoThumb.BackgroundImage
 				Panel_VideoThumb.BackgroundImage = sourceControlRect
+				If alteVorschau IsNot Nothing Then alteVorschau.Dispose()
 
 			End If
 
@@ -467,7 +472,7 @@ Public Class Frm_hauptform
 		Dim AktuelleZeichenkette As String = ListView1.SelectedItems(0).Text
 
 		For cc = 1 To MaxNummernListe
-			If NummernListe(cc).Nummer = AktuelleZeichenkette Then
+			If NummernListe(cc).Nummer = AktuelleZeichenkette And NummernListe(cc).Status = 1 Then
 				' A red background means correction mode, toggled by btn_korrektur. In that mode
 				' the entry is removed instead of marked ready.
 				If ListView1.BackColor = Color.Red Then
@@ -500,7 +505,7 @@ Public Class Frm_hauptform
 		Dim AktuelleZeichenkette As String = ListView2.SelectedItems(0).Text
 
 		For cc = 1 To MaxNummernListe
-			If NummernListe(cc).Nummer = AktuelleZeichenkette Then
+			If NummernListe(cc).Nummer = AktuelleZeichenkette And NummernListe(cc).Status = 2 Then
 				' Correction mode sends a ready number back to open. Otherwise it is marked done.
 				If ListView1.BackColor = Color.Red Then
 					NummernListe(cc).Status = 1
@@ -531,7 +536,7 @@ Public Class Frm_hauptform
 		Dim AktuelleZeichenkette As String = ListView3.SelectedItems(0).Text
 
 		For cc = 1 To MaxNummernListe
-			If NummernListe(cc).Nummer = AktuelleZeichenkette Then
+			If NummernListe(cc).Nummer = AktuelleZeichenkette And NummernListe(cc).Status = 3 Then
 				' Correction mode reopens a done number as ready. With khaki delete mode on, it is
 				' removed. Otherwise nothing changes.
 				If ListView1.BackColor = Color.Red Then

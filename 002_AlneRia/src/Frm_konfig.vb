@@ -20,6 +20,7 @@ Public Class Frm_konfig
     Private Sub Frm_konfig_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
         My.Settings.Bildschirmnummer = Me.ComboBox_Bildschirm.SelectedIndex
+        If My.Settings.Bildschirmnummer < 0 Then My.Settings.Bildschirmnummer = 0
         My.Settings.TextLinksOben = Me.TextBox_obenlinks.Text
         My.Settings.TextRechtsOben = Me.TextBox_obenrechts.Text
         My.Settings.TextMitteUnten = Me.TextBox_untenmitte.Text

@@ -75,6 +75,9 @@ Module Module1
             For intFilesCounter = 0 To intFiles
                 FileArray.Add(FileArrayLocal(intFilesCounter).ToString)
             Next
+            For Each Unterordner In DirArray
+                SeekFiles(Unterordner, FileArray)
+            Next
         Catch ex As Exception
 
         End Try
