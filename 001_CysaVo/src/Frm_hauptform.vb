@@ -431,9 +431,9 @@ Public Class Frm_hauptform
     End Sub
 
     ''' <summary>
-    ''' Handles Click despite its name. Only the first slot whose number matches is changed.
+    ''' Only the first slot whose number matches is changed.
     ''' </summary>
-    Private Sub ListView1_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ListView1.Click
+    Private Sub ListView1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ListView1.Click
         If ListView1.SelectedItems.Count = 0 Then
             Exit Sub
         End If
@@ -464,7 +464,7 @@ Public Class Frm_hauptform
         ShowListen()
         btn_fokus.Focus()
     End Sub
-    Private Sub ListView2_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ListView2.Click
+    Private Sub ListView2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ListView2.Click
         If ListView2.SelectedItems.Count = 0 Then
             Exit Sub
         End If
@@ -493,7 +493,7 @@ Public Class Frm_hauptform
         btn_fokus.Focus()
     End Sub
 
-    Private Sub ListView3_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ListView3.Click
+    Private Sub ListView3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ListView3.Click
         If ListView3.SelectedItems.Count = 0 Then
             Exit Sub
         End If
@@ -657,11 +657,11 @@ Public Class Frm_hauptform
         End If
     End Sub
 
-    Private Sub ListView2_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles ListView2.SelectedIndexChanged
+    Private Sub ListView2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView2.SelectedIndexChanged
         Frm_anzeige.Label4.Text = My.Settings.TextMitteUnten
     End Sub
 
-    Private Sub ListView1_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles ListView1.SelectedIndexChanged
+    Private Sub ListView1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView1.SelectedIndexChanged
         If IstDemo() Then
             'demoinfo
             'demo beschränkung und einblendung

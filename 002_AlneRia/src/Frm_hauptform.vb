@@ -465,7 +465,7 @@ Public Class Frm_hauptform
 
 	End Sub
 
-	Private Sub ListView1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView1.Click
+	Private Sub ListView1_Click(sender As Object, e As EventArgs) Handles ListView1.Click
 
 		If ListView1.SelectedItems.Count = 0 Then Exit Sub
 
@@ -498,7 +498,7 @@ Public Class Frm_hauptform
 
 	End Sub
 
-	Private Sub ListView2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView2.Click
+	Private Sub ListView2_Click(sender As Object, e As EventArgs) Handles ListView2.Click
 
 		If ListView2.SelectedItems.Count = 0 Then Exit Sub
 
@@ -529,7 +529,7 @@ Public Class Frm_hauptform
 	End Sub
 
 
-	Private Sub ListView3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView3.Click
+	Private Sub ListView3_Click(sender As Object, e As EventArgs) Handles ListView3.Click
 
 		If ListView3.SelectedItems.Count = 0 Then Exit Sub
 
@@ -710,11 +710,11 @@ Public Class Frm_hauptform
 
 	End Sub
 
-	Private Sub ListView2_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles ListView2.SelectedIndexChanged
+	Private Sub ListView2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView2.SelectedIndexChanged
 		Frm_anzeige.Label4.Text = My.Settings.TextMitteUnten
 	End Sub
 
-	Private Sub ListView1_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles ListView1.SelectedIndexChanged
+	Private Sub ListView1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView1.SelectedIndexChanged
 
 		If IstDemo() = True Then
 			Frm_anzeige.Label4.Text = "Unlizenzierte Demoversion von AlneRia Display!"
