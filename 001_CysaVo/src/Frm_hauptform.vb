@@ -153,14 +153,14 @@ Public Class Frm_hauptform
             Application.DoEvents()
 
             '2. Screenshot anfertigen 
-            Dim _image As New Bitmap(Frm_anzeige.Width, Frm_anzeige.Height)
-            Dim g As Graphics = Graphics.FromImage(_image)
+            Dim Vorschaubild As New Bitmap(Frm_anzeige.Width, Frm_anzeige.Height)
+            Dim g As Graphics = Graphics.FromImage(Vorschaubild)
             ' Copies whatever is on screen at the display's position, so a window covering it
             ' appears in the preview too.
             g.CopyFromScreen(Frm_anzeige.Location.X, Frm_anzeige.Location.Y, 0, 0, Frm_anzeige.Size)
             g.Dispose()
             Dim alteVorschau As Image = Panel_VideoThumb.BackgroundImage
-            Panel_VideoThumb.BackgroundImage = _image
+            Panel_VideoThumb.BackgroundImage = Vorschaubild
             If alteVorschau IsNot Nothing Then alteVorschau.Dispose()
 
         End If

@@ -82,29 +82,29 @@ Public Class Frm_hauptform
 
 			TimerZaehler = 0
 
-			Dim progdir As String = IO.Path.Combine(My.Settings.FlexX_Datenverzeichnis, "ausgabenummern.txt")
-			If IO.File.Exists(progdir) Then
-				Me.Text = "TorleVia SelfService file import " & progdir
+			Dim datenfile As String = IO.Path.Combine(My.Settings.FlexX_Datenverzeichnis, "ausgabenummern.txt")
+			If IO.File.Exists(datenfile) Then
+				Me.Text = "TorleVia SelfService file import " & datenfile
 				Dim EinzelZeile As String = ""
-				Dim StremReader As New System.IO.StreamReader(progdir)
-				Dim int As Integer = 1
+				Dim sr As New StreamReader(datenfile)
+				Dim aktuellerZeiger As Integer = 1
 				Do
-					EinzelZeile = StremReader.ReadLine
+					EinzelZeile = sr.ReadLine
 					If EinzelZeile IsNot Nothing Then
 						' Lines are stored from index 1. The buffer doubles when a file has more
 						' lines than fit.
-						If int > InputPufferString.GetUpperBound(0) Then ReDim Preserve InputPufferString(int * 2)
-						InputPufferString(int) = EinzelZeile
-						int += 1
+						If aktuellerZeiger > InputPufferString.GetUpperBound(0) Then ReDim Preserve InputPufferString(aktuellerZeiger * 2)
+						InputPufferString(aktuellerZeiger) = EinzelZeile
+						aktuellerZeiger += 1
 					End If
 				Loop Until EinzelZeile Is Nothing
-				StremReader.Close()
+				sr.Close()
 
 				' Deleting after reading means each line is imported once. The till has to write a
 				' new file for further numbers.
-				System.IO.File.Delete(progdir)
+				System.IO.File.Delete(datenfile)
 
-				For a = 1 To int - 1
+				For a = 1 To aktuellerZeiger - 1
 
 					TastaturPuffer.Clear()
 					' Each imported line is trimmed and cut to four characters: "0123456" gives
@@ -141,11 +141,11 @@ Public Class Frm_hauptform
 				SeekFiles(My.Settings.Bildordner, BilderListe)
 
 				If BilderListe.Count > 0 Then
-					For vvv = AktuellesBild To BilderListe.Count - 1
+					For i = AktuellesBild To BilderListe.Count - 1
 						AktuellesBild += 1
-						If UCase(BilderListe(vvv)).EndsWith(".JPG") Or UCase(BilderListe(vvv)).EndsWith(".GIF") Or UCase(BilderListe(vvv)).EndsWith(".BMP") Or UCase(BilderListe(vvv)).EndsWith(".PNG") Then
+						If UCase(BilderListe(i)).EndsWith(".JPG") Or UCase(BilderListe(i)).EndsWith(".GIF") Or UCase(BilderListe(i)).EndsWith(".BMP") Or UCase(BilderListe(i)).EndsWith(".PNG") Then
 							Dim altesBild As Image = Frm_anzeige.Panel_Video.BackgroundImage
-							Frm_anzeige.Panel_Video.BackgroundImage = Image.FromFile(BilderListe(vvv))
+							Frm_anzeige.Panel_Video.BackgroundImage = Image.FromFile(BilderListe(i))
 							If altesBild IsNot Nothing Then altesBild.Dispose()
 							Exit For
 						End If
@@ -167,12 +167,12 @@ Public Class Frm_hauptform
 				' copies whatever is on screen there, including windows lying over it.
 				Application.DoEvents()
 
-				Dim sourceControlRect As New Bitmap(Frm_anzeige.Width, Frm_anzeige.Height)
-				Dim g As Graphics = Graphics.FromImage(sourceControlRect)
+				Dim Vorschaubild As New Bitmap(Frm_anzeige.Width, Frm_anzeige.Height)
+				Dim g As Graphics = Graphics.FromImage(Vorschaubild)
 				g.CopyFromScreen(Frm_anzeige.Location.X, Frm_anzeige.Location.Y, 0, 0, Frm_anzeige.Size)
 				g.Dispose()
 				Dim alteVorschau As Image = Panel_VideoThumb.BackgroundImage
-				Panel_VideoThumb.BackgroundImage = sourceControlRect
+				Panel_VideoThumb.BackgroundImage = Vorschaubild
 				If alteVorschau IsNot Nothing Then alteVorschau.Dispose()
 
 			End If
