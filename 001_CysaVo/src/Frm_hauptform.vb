@@ -342,7 +342,6 @@ Public Class Frm_hauptform
             Next
         End If
 
-        NummerString = ""
         TastaturPuffer.Clear()
         SortiereNachdatum()
         ShowListen()
@@ -383,7 +382,7 @@ Public Class Frm_hauptform
         Next
 
         'Ausgabe
-        Dim vergleichint As Integer = 1
+        Dim Platz As Integer = 1
         Frm_anzeige.ListView_big1.Items.Clear()
         Frm_anzeige.ListView_big2.Items.Clear()
         Frm_anzeige.ListView_big3.Items.Clear()
@@ -391,19 +390,19 @@ Public Class Frm_hauptform
             If Not NummernListe(x).Nummer = "" And NummernListe(x).Status = 1 Then
                 ' Open numbers fill the display lists 7 at a time. With 20 open, big1 gets 7, big2
                 ' gets 7 and big3 gets 6.
-                If vergleichint <= 7 Then
+                If Platz <= 7 Then
                     Frm_anzeige.ListView_big1.Items.Add(NummernListe(x).Nummer)
-                ElseIf vergleichint > 7 And vergleichint < 15 Then
+                ElseIf Platz > 7 And Platz < 15 Then
                     Frm_anzeige.ListView_big2.Items.Add(NummernListe(x).Nummer)
-                ElseIf vergleichint > 14 Then
+                ElseIf Platz > 14 Then
                     Frm_anzeige.ListView_big3.Items.Add(NummernListe(x).Nummer)
                 End If
 
-                vergleichint += 1
+                Platz += 1
             End If
         Next
 
-        vergleichint = 1
+        Platz = 1
         Frm_anzeige.ListView_big4.Items.Clear()
         Frm_anzeige.ListView_big5.Items.Clear()
         For x As Integer = 1 To MaxNummernListe
@@ -411,21 +410,21 @@ Public Class Frm_hauptform
                 ' With the picture panel visible only the first 2 ready numbers go to the large
                 ' list, otherwise the first 4.
                 If Frm_anzeige.Panel_Video.Visible Then
-                    If vergleichint <= 2 Then
+                    If Platz <= 2 Then
                         Frm_anzeige.ListView_big4.Items.Add(NummernListe(x).Nummer)
-                    ElseIf vergleichint > 2 Then
+                    ElseIf Platz > 2 Then
                         Frm_anzeige.ListView_big5.Items.Add(NummernListe(x).Nummer)
                     End If
                 Else
-                    If vergleichint <= 4 Then
+                    If Platz <= 4 Then
                         Frm_anzeige.ListView_big4.Items.Add(NummernListe(x).Nummer)
-                    ElseIf vergleichint > 4 Then
+                    ElseIf Platz > 4 Then
                         Frm_anzeige.ListView_big5.Items.Add(NummernListe(x).Nummer)
                     End If
                 End If
 
 
-                vergleichint += 1
+                Platz += 1
             End If
         Next
     End Sub
@@ -437,10 +436,10 @@ Public Class Frm_hauptform
         If ListView1.SelectedItems.Count = 0 Then
             Exit Sub
         End If
-        Dim StringZumLoeschen As String = ListView1.SelectedItems.Item(0).Text
+        Dim AktuelleZeichenkette As String = ListView1.SelectedItems.Item(0).Text
 
         For x As Integer = 1 To MaxNummernListe
-            If NummernListe(x).Nummer = StringZumLoeschen And NummernListe(x).Status = 1 Then
+            If NummernListe(x).Nummer = AktuelleZeichenkette And NummernListe(x).Status = 1 Then
                 'ab Status 2 ändern
                 If ListView1.BackColor = Color.Red Then
                     NummernListe(x).Status = 0
@@ -468,10 +467,10 @@ Public Class Frm_hauptform
         If ListView2.SelectedItems.Count = 0 Then
             Exit Sub
         End If
-        Dim StringZumLoeschen As String = ListView2.SelectedItems.Item(0).Text
+        Dim AktuelleZeichenkette As String = ListView2.SelectedItems.Item(0).Text
 
         For x As Integer = 1 To MaxNummernListe
-            If NummernListe(x).Nummer = StringZumLoeschen And NummernListe(x).Status = 2 Then
+            If NummernListe(x).Nummer = AktuelleZeichenkette And NummernListe(x).Status = 2 Then
                 'löschen
                 If ListView1.BackColor = Color.Red Then
                     NummernListe(x).Status = 1 'löschen
@@ -497,10 +496,10 @@ Public Class Frm_hauptform
         If ListView3.SelectedItems.Count = 0 Then
             Exit Sub
         End If
-        Dim StringZumLoeschen As String = ListView3.SelectedItems.Item(0).Text
+        Dim AktuelleZeichenkette As String = ListView3.SelectedItems.Item(0).Text
 
         For x As Integer = 1 To MaxNummernListe
-            If NummernListe(x).Nummer = StringZumLoeschen And NummernListe(x).Status = 3 Then
+            If NummernListe(x).Nummer = AktuelleZeichenkette And NummernListe(x).Status = 3 Then
                 'wieder aufmachen
                 If ListView1.BackColor = Color.Red Then
                     NummernListe(x).Status = 2 'löschen
@@ -639,9 +638,9 @@ Public Class Frm_hauptform
     ''' </summary>
     Public Sub SpeichereDaten()
         'speichere daten
-        Dim Stream1 = New FileStream("AlneRiaDaten.dat", FileMode.Create, FileAccess.Write)
-        Serialize(Stream1, NummernListe)
-        Stream1.Dispose()
+        Dim myStream = New FileStream("AlneRiaDaten.dat", FileMode.Create, FileAccess.Write)
+        Serialize(myStream, NummernListe)
+        myStream.Dispose()
     End Sub
     ''' <summary>
     ''' ReDim first so a missing file leaves 1001 empty slots. A loaded array replaces it as stored,
@@ -651,9 +650,9 @@ Public Class Frm_hauptform
         'Lade daten
         ReDim NummernListe(MaxNummernListe)
         If File.Exists("AlneRiaDaten.dat") Then
-            Dim Stream2 = New FileStream("AlneRiaDaten.dat", FileMode.Open, FileAccess.Read)
-            NummernListe = Deserialize(Of ListenStruktur())(Stream2)
-            Stream2.Dispose()
+            Dim myStream = New FileStream("AlneRiaDaten.dat", FileMode.Open, FileAccess.Read)
+            NummernListe = Deserialize(Of ListenStruktur())(myStream)
+            myStream.Dispose()
         End If
     End Sub
 

@@ -330,41 +330,41 @@ Public Class Frm_hauptform
 
 	Sub NummerHinzufuegen()
 
-		Dim TempString As String = ""
+		Dim NummerString As String = ""
 
 		If My.Settings.Vierstellig Then
 
 			' Zero-padded to the configured width: "7" becomes "0007" or "007". Longer input is
 			' taken as is.
-			If TastaturPuffer.Length = 1 Then TempString = "000" & TastaturPuffer.ToString
-			If TastaturPuffer.Length = 2 Then TempString = "00" & TastaturPuffer.ToString
-			If TastaturPuffer.Length = 3 Then TempString = "0" & TastaturPuffer.ToString
-			If TastaturPuffer.Length > 3 Then TempString = TastaturPuffer.ToString
+			If TastaturPuffer.Length = 1 Then NummerString = "000" & TastaturPuffer.ToString
+			If TastaturPuffer.Length = 2 Then NummerString = "00" & TastaturPuffer.ToString
+			If TastaturPuffer.Length = 3 Then NummerString = "0" & TastaturPuffer.ToString
+			If TastaturPuffer.Length > 3 Then NummerString = TastaturPuffer.ToString
 
 		Else
 
-			If TastaturPuffer.Length = 1 Then TempString = "00" & TastaturPuffer.ToString
-			If TastaturPuffer.Length = 2 Then TempString = "0" & TastaturPuffer.ToString
-			If TastaturPuffer.Length > 2 Then TempString = TastaturPuffer.ToString
+			If TastaturPuffer.Length = 1 Then NummerString = "00" & TastaturPuffer.ToString
+			If TastaturPuffer.Length = 2 Then NummerString = "0" & TastaturPuffer.ToString
+			If TastaturPuffer.Length > 2 Then NummerString = TastaturPuffer.ToString
 
 		End If
 
-		Label_nummer.Text = TempString
+		Label_nummer.Text = NummerString
 		btn_nummer.Text = vbCrLf & "manuell"
 
 		For index = 1 To MaxNummernListe
 
 			' A number that is still open or ready is refused and shown in red. A number already
 			' done may be entered again.
-			If NummernListe(index).Nummer = TempString And NummernListe(index).Status <> 3 Then
-				TempString = ""
+			If NummernListe(index).Nummer = NummerString And NummernListe(index).Status <> 3 Then
+				NummerString = ""
 				Label_nummer.ForeColor = Color.Red
 				Exit For
 			End If
 
 		Next
 
-		If TempString = "" Then
+		If NummerString = "" Then
 			'nichts
 		Else
 
@@ -375,7 +375,7 @@ Public Class Frm_hauptform
 				' notice.
 				If NummernListe(index).Nummer = "" Then
 
-					NummernListe(index).Nummer = TempString
+					NummernListe(index).Nummer = NummerString
 					' MMddHHmmss read as a number: month 3, day 9 at 14:05:07 gives 309140507.
 					NummernListe(index).Datum = CLng(Format(Now, "MMddHHmmss"))
 					NummernListe(index).Status = 1
@@ -389,7 +389,6 @@ Public Class Frm_hauptform
 
 		End If
 
-		TempString = ""
 		TastaturPuffer.Clear()
 
 		SortiereNachdatum()
@@ -418,7 +417,7 @@ Public Class Frm_hauptform
 		Next
 
 
-		Dim btemp As Integer = 1
+		Dim Platz As Integer = 1
 		Frm_anzeige.ListView_big1.Items.Clear()
 		Frm_anzeige.ListView_big2.Items.Clear()
 		Frm_anzeige.ListView_big3.Items.Clear()
@@ -427,18 +426,18 @@ Public Class Frm_hauptform
 		' 15 on.
 		For cc = 1 To MaxNummernListe
 			If NummernListe(cc).Nummer <> "" And NummernListe(cc).Status = 1 Then
-				If btemp <= 7 Then
+				If Platz <= 7 Then
 					Frm_anzeige.ListView_big1.Items.Add(NummernListe(cc).Nummer)
-				ElseIf btemp > 7 And btemp < 15 Then
+				ElseIf Platz > 7 And Platz < 15 Then
 					Frm_anzeige.ListView_big2.Items.Add(NummernListe(cc).Nummer)
-				ElseIf btemp > 14 Then
+				ElseIf Platz > 14 Then
 					Frm_anzeige.ListView_big3.Items.Add(NummernListe(cc).Nummer)
 				End If
-				btemp += 1
+				Platz += 1
 			End If
 		Next
 
-		btemp = 1
+		Platz = 1
 		Frm_anzeige.ListView_big4.Items.Clear()
 		Frm_anzeige.ListView_big5.Items.Clear()
 
@@ -447,19 +446,19 @@ Public Class Frm_hauptform
 				' With the picture panel visible, only the first two ready numbers go into the
 				' large ListView_big4, otherwise four. The rest go to ListView_big5.
 				If Frm_anzeige.Panel_Video.Visible = True Then
-					If btemp <= 2 Then
+					If Platz <= 2 Then
 						Frm_anzeige.ListView_big4.Items.Add(NummernListe(cc).Nummer)
-					ElseIf btemp > 2 Then
+					ElseIf Platz > 2 Then
 						Frm_anzeige.ListView_big5.Items.Add(NummernListe(cc).Nummer)
 					End If
 				Else
-					If btemp <= 4 Then
+					If Platz <= 4 Then
 						Frm_anzeige.ListView_big4.Items.Add(NummernListe(cc).Nummer)
-					ElseIf btemp > 4 Then
+					ElseIf Platz > 4 Then
 						Frm_anzeige.ListView_big5.Items.Add(NummernListe(cc).Nummer)
 					End If
 				End If
-				btemp += 1
+				Platz += 1
 			End If
 		Next
 
