@@ -343,7 +343,7 @@ Public Class Frm_hauptform
         End If
 
         TastaturPuffer.Clear()
-        SortiereNachdatum()
+        ListeAufraeumen()
         ShowListen()
         btn_fokus.Focus()
     End Sub
@@ -459,7 +459,7 @@ Public Class Frm_hauptform
         ListView2.BackColor = Color.White
         ListView3.BackColor = Color.White
 
-        SortiereNachdatum()
+        ListeAufraeumen()
         ShowListen()
         btn_fokus.Focus()
     End Sub
@@ -487,7 +487,7 @@ Public Class Frm_hauptform
         ListView2.BackColor = Color.White
         ListView3.BackColor = Color.White
 
-        SortiereNachdatum()
+        ListeAufraeumen()
         ShowListen()
         btn_fokus.Focus()
     End Sub
@@ -525,7 +525,7 @@ Public Class Frm_hauptform
             ListView3.BackColor = Color.White
         End If
 
-        SortiereNachdatum()
+        ListeAufraeumen()
         ShowListen()
         btn_fokus.Focus()
     End Sub
@@ -544,7 +544,7 @@ Public Class Frm_hauptform
         SpeichereDaten()
     End Sub
 
-    Public Sub SortiereNachdatum()
+    Public Sub ListeAufraeumen()
 
         'korrektur
         'status 1 = wartend
@@ -552,12 +552,12 @@ Public Class Frm_hauptform
         'status 3 = ist in abholliste ist in liste 3 
         'status 0 = beim einlesen der dateien und beim löschen auf 0
         Dim LoeschenVerschieben As Integer = 0
-        Dim counter As Integer = 0
-        Dim blan As Integer = 0
+        Dim AktuellesElement As Integer = 0
+        Dim AnzahlAbgeholt As Integer = 0
 
         For x As Integer = 1 To MaxNummernListe
             If NummernListe(x).Status = 3 Then
-                blan += 1
+                AnzahlAbgeholt += 1
             End If
 
             'wenn Position leer ist dann
@@ -571,7 +571,7 @@ Public Class Frm_hauptform
                         NummernListe(o).Nummer = ""
                         NummernListe(o).Datum = 0
                         NummernListe(o).Status = 1
-                        counter = o
+                        AktuellesElement = o
                         Exit For
                     End If
 
@@ -582,24 +582,24 @@ Public Class Frm_hauptform
                 LoeschenVerschieben += 1
 
             End If
-            ' Only two gaps are closed per call, so blan counts collected entries only among the
-            ' slots scanned up to this point.
+            ' Only two gaps are closed per call, so AnzahlAbgeholt counts collected entries only
+            ' among the slots scanned up to this point.
             If LoeschenVerschieben > 1 Then
                 Exit For
             End If
         Next
 
         ' With more than 8 collected entries, the lowest-placed collected one is cleared and the
-        ' slots up to counter shift down over it. counter stays 0 when no gap was found, and then
-        ' nothing is removed.
-        If blan > 8 Then
+        ' slots up to AktuellesElement shift down over it. AktuellesElement stays 0 when no gap
+        ' was found, and then nothing is removed.
+        If AnzahlAbgeholt > 8 Then
             'wenn status = 3 zähle -> wenn über 8 lösche davon die erste nummer und Liste verschieben
-            For b As Integer = 1 To counter
+            For b As Integer = 1 To AktuellesElement
                 If NummernListe(b).Status = 3 Then
                     NummernListe(b).Nummer = ""
                     NummernListe(b).Datum = 0
                     NummernListe(b).Status = 0
-                    For d As Integer = b To counter
+                    For d As Integer = b To AktuellesElement
                         NummernListe(d) = NummernListe(d + 1)
 
                     Next

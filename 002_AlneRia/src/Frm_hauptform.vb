@@ -391,7 +391,7 @@ Public Class Frm_hauptform
 
 		TastaturPuffer.Clear()
 
-		SortiereNachdatum()
+		ListeAufraeumen()
 		ShowListen()
 
 		btn_fokus.Focus()
@@ -489,7 +489,7 @@ Public Class Frm_hauptform
 		ListView2.BackColor = Color.White
 		ListView3.BackColor = Color.White
 
-		SortiereNachdatum()
+		ListeAufraeumen()
 		ShowListen()
 
 		btn_fokus.Focus()
@@ -519,7 +519,7 @@ Public Class Frm_hauptform
 		ListView2.BackColor = Color.White
 		ListView3.BackColor = Color.White
 
-		SortiereNachdatum()
+		ListeAufraeumen()
 		ShowListen()
 
 		btn_fokus.Focus()
@@ -559,7 +559,7 @@ Public Class Frm_hauptform
 			ListView3.BackColor = Color.White
 		End If
 
-		SortiereNachdatum()
+		ListeAufraeumen()
 		ShowListen()
 
 		btn_fokus.Focus()
@@ -589,19 +589,19 @@ Public Class Frm_hauptform
 	End Sub
 
 	''' <summary>
-	''' Despite the name, no Datum is compared. It closes gaps: each run of entries after an empty
-	''' slot moves up one place, keeping entry order, and it stops at the second empty slot.
+	''' Closes gaps: each run of entries after an empty slot moves up one place, keeping entry
+	''' order, and it stops at the second empty slot.
 	''' Example: A,_,B,C,_ becomes A,B,C,_,_ with AktuellesElement = 4, the first free slot.
 	''' </summary>
-	Sub SortiereNachdatum()
+	Sub ListeAufraeumen()
 
 		Dim AktuellesElement As Integer = 0
-		Dim txx As Integer = 0
-		Dim anz As Integer = 0
+		Dim LoeschenVerschieben As Integer = 0
+		Dim AnzahlAbgeholt As Integer = 0
 
 		For tx1 = 1 To MaxNummernListe
 
-			If NummernListe(tx1).Status = 3 Then anz += 1
+			If NummernListe(tx1).Status = 3 Then AnzahlAbgeholt += 1
 
 			' A slot counts as empty by Nummer alone. Status is not consulted, so the Status 1
 			' given to cleared slots is never shown.
@@ -623,17 +623,17 @@ Public Class Frm_hauptform
 
 				Next
 
-				txx += 1
+				LoeschenVerschieben += 1
 
 			End If
 
-			If txx > 1 Then Exit For
+			If LoeschenVerschieben > 1 Then Exit For
 
 		Next
 
 		' With more than 8 done numbers, the first done entry in array order (the oldest) is
 		' removed and the rest shift up. Each call trims the done list by one.
-		If anz > 8 Then
+		If AnzahlAbgeholt > 8 Then
 
 			For ff = 1 To AktuellesElement
 
