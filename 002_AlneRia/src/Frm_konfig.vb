@@ -58,8 +58,7 @@ Public Class Frm_konfig
 
         Me.ComboBox_Bildschirm.Items.Clear()
 
-        Dim screencounter As Integer = 0
-        screencounter = Screen.AllScreens.Count
+        Dim screencounter As Integer = Screen.AllScreens.Count
 
         ' With one screen the list stays empty and only Text is set, so SelectedIndex remains -1.
         If screencounter = 1 Then

@@ -5,27 +5,26 @@ Imports System.Security.Principal
 Module Module1
 
 
-    Sub Serialize(ByVal fi As System.IO.FileInfo, ByVal obj As Object)
-        Using strm = fi.Open(System.IO.FileMode.Create)
+    Sub Serialize(ByVal fi As FileInfo, ByVal obj As Object)
+        Using strm = fi.Open(FileMode.Create)
             Serialize(strm, obj)
         End Using
     End Sub
 
-    Sub Serialize(ByVal strm As System.IO.Stream, ByVal obj As Object)
-        Dim bf = New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+    Sub Serialize(ByVal strm As Stream, ByVal obj As Object)
+        Dim bf = New BinaryFormatter
         bf.Serialize(strm, obj)
     End Sub
 
-    Function Deserialize(Of T)(ByVal fi As System.IO.FileInfo) As T
+    Function Deserialize(Of T)(ByVal fi As FileInfo) As T
         Using strm = fi.OpenRead()
             Return Deserialize(Of T)(strm)
         End Using
     End Function
 
-    Function Deserialize(Of T)(ByVal strm As System.IO.Stream) As T
-        Dim bf = New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
-        Dim res = bf.Deserialize(strm)
-        Return CType(res, T)
+    Function Deserialize(Of T)(ByVal strm As Stream) As T
+        Dim bf = New BinaryFormatter
+        Return CType(bf.Deserialize(strm), T)
     End Function
 
     Function GetHDDSerial() As String
@@ -71,9 +70,8 @@ Module Module1
             DirArray = Directory.GetDirectories(Root)
 
 
-            Dim intFiles As Integer = UBound(FileArrayLocal)
-            For intFilesCounter = 0 To intFiles
-                FileArray.Add(FileArrayLocal(intFilesCounter).ToString)
+            For intFilesCounter = 0 To UBound(FileArrayLocal)
+                FileArray.Add(FileArrayLocal(intFilesCounter))
             Next
             For Each Unterordner In DirArray
                 SeekFiles(Unterordner, FileArray)
