@@ -138,9 +138,7 @@ Public Class Frm_hauptform
                         AktuellesBild += 1
                         ' Only .jpg, .gif, .bmp and .png entries, in any letter case, are shown.
                         If UCase(BilderListe(i)).EndsWith(".JPG") Or UCase(BilderListe(i)).EndsWith(".GIF") Or UCase(BilderListe(i)).EndsWith(".BMP") Or UCase(BilderListe(i)).EndsWith(".PNG") Then
-                            Dim altesBild As Image = Frm_anzeige.Panel_Video.BackgroundImage
-                            Frm_anzeige.Panel_Video.BackgroundImage = Image.FromFile(BilderListe.Item(i))
-                            If altesBild IsNot Nothing Then altesBild.Dispose()
+                            ErsetzeHintergrundbild(Frm_anzeige.Panel_Video, Image.FromFile(BilderListe.Item(i)))
                             Exit For
                         End If
                     Next
@@ -159,9 +157,7 @@ Public Class Frm_hauptform
             ' appears in the preview too.
             g.CopyFromScreen(Frm_anzeige.Location.X, Frm_anzeige.Location.Y, 0, 0, Frm_anzeige.Size)
             g.Dispose()
-            Dim alteVorschau As Image = Panel_VideoThumb.BackgroundImage
-            Panel_VideoThumb.BackgroundImage = Vorschaubild
-            If alteVorschau IsNot Nothing Then alteVorschau.Dispose()
+            ErsetzeHintergrundbild(Panel_VideoThumb, Vorschaubild)
 
         End If
     End Sub

@@ -144,9 +144,7 @@ Public Class Frm_hauptform
 					For i = AktuellesBild To BilderListe.Count - 1
 						AktuellesBild += 1
 						If UCase(BilderListe(i)).EndsWith(".JPG") Or UCase(BilderListe(i)).EndsWith(".GIF") Or UCase(BilderListe(i)).EndsWith(".BMP") Or UCase(BilderListe(i)).EndsWith(".PNG") Then
-							Dim altesBild As Image = Frm_anzeige.Panel_Video.BackgroundImage
-							Frm_anzeige.Panel_Video.BackgroundImage = Image.FromFile(BilderListe(i))
-							If altesBild IsNot Nothing Then altesBild.Dispose()
+							ErsetzeHintergrundbild(Frm_anzeige.Panel_Video, Image.FromFile(BilderListe(i)))
 							Exit For
 						End If
 					Next
@@ -171,9 +169,7 @@ Public Class Frm_hauptform
 				Dim g As Graphics = Graphics.FromImage(Vorschaubild)
 				g.CopyFromScreen(Frm_anzeige.Location.X, Frm_anzeige.Location.Y, 0, 0, Frm_anzeige.Size)
 				g.Dispose()
-				Dim alteVorschau As Image = Panel_VideoThumb.BackgroundImage
-				Panel_VideoThumb.BackgroundImage = Vorschaubild
-				If alteVorschau IsNot Nothing Then alteVorschau.Dispose()
+				ErsetzeHintergrundbild(Panel_VideoThumb, Vorschaubild)
 
 			End If
 

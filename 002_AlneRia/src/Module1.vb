@@ -63,6 +63,13 @@ Module Module1
         Return True
     End Function
 
+    ''' <summary>Shows bild as the control's background and releases the image shown before.</summary>
+    Sub ErsetzeHintergrundbild(ByVal ziel As Control, ByVal bild As Image)
+        Dim altesBild As Image = ziel.BackgroundImage
+        ziel.BackgroundImage = bild
+        If altesBild IsNot Nothing Then altesBild.Dispose()
+    End Sub
+
     Sub SeekFiles(ByVal Root As String, ByRef FileArray As List(Of String))
         Dim DirArray, FileArrayLocal As String()
         Try
