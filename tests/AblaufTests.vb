@@ -162,7 +162,7 @@ Public Class AblaufTests
                                Dim bilder = Directory.CreateDirectory(Path.Combine(p.Ordner, "bilder")).FullName
                                For Each groesse In {1, 2, 3}
                                    Using bild As New Bitmap(groesse, groesse)
-                                       bild.Save(Path.Combine(bilder, If(groesse > 1, Directory.CreateDirectory(Path.Combine(bilder, "unter")).FullName, bilder), groesse & ".png"), ImageFormat.Png)
+                                       bild.Save(Path.Combine(If(groesse > 1, Directory.CreateDirectory(Path.Combine(bilder, "unter")).FullName, bilder), groesse & ".png"), ImageFormat.Png)
                                    End Using
                                Next
                                File.WriteAllText(Path.Combine(bilder, "c.txt"), "kein Bild")
